@@ -1,24 +1,10 @@
 Imports System.Reflection
-Imports MathTest.My
 
 ''' <summary>
 ''' The drill window's jobs, with Form2 opened from Form1 as the program opens it.
 ''' </summary>
 Public Class DrillTests
-    Implements IDisposable
-
-    Private ReadOnly forms As MyProject.MyForms = MyProject.Forms
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        forms.Form2 = Nothing
-        forms.Form1 = Nothing
-    End Sub
-
-    Private Function OpenDrill(ByVal sign As Button) As MathTest.Form2
-        forms.Form1.Show()
-        sign.PerformClick()
-        Return forms.Form2
-    End Function
+    Inherits DefaultFormsTest
 
     Private Function StartCountdown(ByVal sign As Button) As MathTest.Form2
         Dim drill = OpenDrill(sign)

@@ -1,15 +1,15 @@
-Imports System.Reflection
 Imports MathTest.My
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Drives the windows through their default instances, as the program does.
+''' Drives the windows through their default instances, as the program does, and drops them after
+''' each test.
 ''' </summary>
-Public Class FormTests
+Public MustInherit Class DefaultFormsTest
     Implements IDisposable
 
-    Private ReadOnly forms As MyProject.MyForms = MyProject.Forms
+    Friend ReadOnly forms As MyProject.MyForms = MyProject.Forms
 
     Public Sub Dispose() Implements IDisposable.Dispose
         forms.Form2 = Nothing
@@ -18,16 +18,15 @@ Public Class FormTests
         forms.Form4 = Nothing
     End Sub
 
-    Private Function OpenDrill(ByVal sign As Button) As MathTest.Form2
+    Protected Function OpenDrill(ByVal sign As Button) As MathTest.Form2
         forms.Form1.Show()
         sign.PerformClick()
         Return forms.Form2
     End Function
+End Class
 
-    Private Sub PressEnter(ByVal box As TextBox)
-        Dim onKeyDown As MethodInfo = GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        onKeyDown.Invoke(box, {New KeyEventArgs(Keys.Enter)})
-    End Sub
+Public Class FormTests
+    Inherits DefaultFormsTest
 
     <Fact>
     Public Sub ChoosingAnOperationOpensTheDrillWithThatSign()
