@@ -1,6 +1,4 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks: only the shapes that Form2.Designer.vb uses.
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Public MustInherit Class Shape
     Public Property Name As String

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The drill window's jobs, with Form2 opened from Form1 as the program opens it.
 ''' </summary>
