@@ -252,6 +252,7 @@ Public Class Form2
             If Not Timer1.Enabled Then
                 txtMyAnswer.Enabled = False
                 btnCheck.Enabled = False
+                TimerToolStripMenuItem.Enabled = True
             End If
 
             If Timer1.Enabled Then

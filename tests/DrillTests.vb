@@ -95,6 +95,13 @@ Public Class DrillTests
         Assert.Equal("0", drill.btnTimer.Text)
         Assert.False(drill.txtMyAnswer.Enabled)
         Assert.False(drill.btnCheck.Enabled)
+
+        ' A new run can be started in the same window.
+        Assert.True(drill.TimerToolStripMenuItem.Enabled)
+        drill.timer15.PerformClick()
+        drill.btnTimer.PerformClick()
+        Assert.Equal("15", drill.btnTimer.Text)
+        Assert.True(drill.btnCheck.Enabled)
     End Sub
 
     <Fact>
