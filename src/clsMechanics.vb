@@ -84,6 +84,7 @@ Public Class clsMecanics
         koernerTemp(0).Y = alpha
 
         transMatrix.TransformPoints(koernerTemp)
+        transMatrix.Dispose()
 
         koernerTemp(0).X = koernerTemp(0).X * lenghtBar1
         koernerTemp(0).Y = koernerTemp(0).Y * lenghtBar1
