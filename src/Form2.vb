@@ -200,7 +200,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWRONG.Click
+    Private Sub lblWRONG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWRONG.Click
 
     End Sub
 
@@ -213,7 +213,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheck.Click
+    Private Sub btnCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheck.Click
 
         If txtMyAnswer.Text = lblDebug.Text Then
             numOK = numOK + 1
@@ -263,7 +263,7 @@ Public Class Form2
         End If
     End Sub
 
-    Public Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimer.Click
+    Public Sub btnTimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimer.Click
         'Start button
         mytime = timerstop
         Timer1.Enabled = True
@@ -285,7 +285,7 @@ Public Class Form2
 
     End Sub
 
-    Public Sub MinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer10.Click
+    Public Sub timer10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer10.Click
         timerstop = 10
         'Enable the start Button
         btnTimer.Enabled = True
