@@ -19,7 +19,7 @@ Public Class Form2
     ''' </summary>
     Dim enable_debug As Boolean = False 'False = no debug
 
-    Public Sub calculat_e()
+    Public Sub calculate()
 
         ' The start button is disabled with each new problem and is enabled again only by choosing
         ' a time from the menu.
@@ -133,7 +133,7 @@ Public Class Form2
         If Form1.WindowState = FormWindowState.Maximized Then
             Me.WindowState = FormWindowState.Maximized
         End If
-        calculat_e()
+        calculate()
     End Sub
 
     ''' <summary>
@@ -181,7 +181,7 @@ Public Class Form2
 
             ' The form repaints the updated counters before the next problem is generated.
             Me.Update()
-            calculat_e()
+            calculate()
             ' The box is cleared after the new problem is set so the next answer starts empty.
             txtMyAnswer.Text = ""
 
@@ -225,7 +225,7 @@ Public Class Form2
             txtMyAnswer.Text = ""
         End If
         Me.Update()
-        calculat_e()
+        calculate()
     End Sub
 
     Private Sub StatusStrip1_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)

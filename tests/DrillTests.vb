@@ -25,7 +25,7 @@ Public Class DrillTests
         For Each sign As String In {"+", "-", "*", "/"}
             drill.myOper = sign
             For i As Integer = 1 To 200
-                drill.calculat_e()
+                drill.calculate()
                 Dim a As Integer = drill.lblNum1.Text
                 Dim b As Integer = drill.lblNum2.Text
                 Dim answer As Integer = drill.lblDebug.Text
