@@ -55,13 +55,11 @@ Public Class Form2
             ' The larger number goes first so the difference is never negative.
             If mynum1 < mynum2 Then
                 'swap Num1 and Num2
-                Dim tmp1 As Integer
-                Dim tmp2 As Integer
+                Dim tmp As Integer
 
-                tmp1 = mynum1
-                tmp2 = mynum2
-                mynum1 = tmp2
-                mynum2 = tmp1
+                tmp = mynum1
+                mynum1 = mynum2
+                mynum2 = tmp
             End If
             theanswer = mynum1 - mynum2
         ElseIf myOper = "*" Then
@@ -94,12 +92,10 @@ Public Class Form2
 
             If mynum1 < mynum2 Then
                 'swap Num1 and Num2
-                Dim tmp1 As Integer
-                Dim tmp2 As Integer
-                tmp1 = mynum1
-                tmp2 = mynum2
-                mynum1 = tmp2
-                mynum2 = tmp1
+                Dim tmp As Integer
+                tmp = mynum1
+                mynum1 = mynum2
+                mynum2 = tmp
                 If enable_debug Then
                     MsgBox("Swapped num1 and num2")
                 End If

@@ -121,9 +121,7 @@ Public Class clsRad
             x = pointRadius * Math.Cos(rad)
             y = pointRadius * Math.Sin(rad)
 
-            Dim temp As New PointF(x, y)
-
-            Return temp
+            Return New PointF(x, y)
 
         End Get
     End Property
