@@ -1,5 +1,5 @@
 ''' <summary>
-''' The drill window's jobs, with Form2 opened from Form1 as the program opens it.
+''' What the drill window does, with Form2 opened from Form1 as the program opens it.
 ''' </summary>
 Public Class DrillTests
     Inherits DefaultFormsTest
